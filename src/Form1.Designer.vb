@@ -42,7 +42,7 @@ Partial Class Form1
         Me.Process1.StartInfo.Arguments = "mslug"
         Me.Process1.StartInfo.CreateNoWindow = True
         Me.Process1.StartInfo.Domain = ""
-        Me.Process1.StartInfo.FileName = "convertneo"
+        Me.Process1.StartInfo.FileName = "convertneo.exe"
         Me.Process1.StartInfo.LoadUserProfile = False
         Me.Process1.StartInfo.Password = Nothing
         Me.Process1.StartInfo.StandardErrorEncoding = Nothing
