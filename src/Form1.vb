@@ -9,9 +9,13 @@ Public Class Form1
             ' one argument, e.g. -usa "C:\My Roms\mslug.zip".
             Process1.StartInfo.Arguments = DetermineRegion() & """" & txtFile.Text & """"
             Process1.Start()
-            ' Blocks until the tool exits, so the bar goes straight from 0 to 100.
+            ' Blocks until the tool exits, so the bar goes straight from 0 to 100 when it succeeds.
             Process1.WaitForExit()
-            ProgressBar1.Value = 100
+            If Process1.ExitCode = 0 Then
+                ProgressBar1.Value = 100
+            Else
+                MsgBox("Conversion failed", MsgBoxStyle.Critical, "Error")
+            End If
         Else
             MsgBox("Choose a valid file", MsgBoxStyle.Exclamation, "Error")
         End If
@@ -19,8 +23,9 @@ Public Class Form1
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         'Will set text to textbox "txtFile"
-        OpenFileDialog1.ShowDialog()
-        txtFile.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            txtFile.Text = OpenFileDialog1.FileName
+        End If
     End Sub
     Public Function DetermineRegion()
         If rbAsia.Checked = True Then

@@ -73,6 +73,12 @@ Public Class Form1Tests
                                                                        End Sub)
             form.btnBrowse.PerformClick()
             Assert.Equal(rom, form.txtFile.Text)
+            ' Cancel keeps the path the user typed.
+            form.txtFile.Text = "typed.zip"
+            Using cancel = AnswerDialog("Choose ROM...", Sub(dialog) All(dialog).OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
+                form.btnBrowse.PerformClick()
+            End Using
+            Assert.Equal("typed.zip", form.txtFile.Text)
         End Using
     End Sub
 
@@ -87,6 +93,18 @@ Public Class Form1Tests
             form.rbEurope.Checked = True
             form.btnConvert.PerformClick()
             Assert.Equal(100, form.ProgressBar1.Value)
+            ' The converter refuses an empty ROM: an error, and the bar doesn't show it done.
+            Dim shown = False
+            form.txtFile.Text = Path.Combine(folder, "empty.zip")
+            File.WriteAllText(form.txtFile.Text, "")
+            Using timer = AnswerDialog("Error", Sub(box)
+                                                    shown = True
+                                                    box.Close()
+                                                End Sub)
+                form.btnConvert.PerformClick()
+            End Using
+            Assert.True(shown)
+            Assert.Equal(0, form.ProgressBar1.Value)
         End Using
         Assert.Equal("-eur" & vbLf & "ROM", File.ReadAllText(Path.Combine(folder, "mslug.neo")))
     End Sub
