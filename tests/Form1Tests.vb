@@ -25,6 +25,16 @@ Public Class Form1Tests
         Return timer
     End Function
 
+    Private errorShown As Boolean
+
+    ' Closes the "Error" message box once it is open, and notes that it was shown.
+    Private Function CloseErrorBox() As Timer
+        Return AnswerDialog("Error", Sub(box)
+                                         errorShown = True
+                                         box.Close()
+                                     End Sub)
+    End Function
+
     Private Shared Function All(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
     End Function
@@ -48,17 +58,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub StartWithoutTheConverterShowsErrorAndExits()
         Environment.CurrentDirectory = Path.GetTempPath()
-        Dim shown = False
         Dim form As New Form1()
-        Using timer = AnswerDialog("Error", Sub(box)
-                                                shown = True
-                                                box.Close()
-                                            End Sub)
+        Using timer = CloseErrorBox()
             form.Show()
         End Using
         ' Takes the quit message that Application.Exit posts, so it ends no later dialog on this thread.
         Application.DoEvents()
-        Assert.True(shown)
+        Assert.True(errorShown)
         Assert.True(form.IsDisposed)
     End Sub
 
@@ -94,16 +100,12 @@ Public Class Form1Tests
             form.btnConvert.PerformClick()
             Assert.Equal(100, form.ProgressBar1.Value)
             ' The converter refuses an empty ROM: an error, and the bar doesn't show it done.
-            Dim shown = False
             form.txtFile.Text = Path.Combine(folder, "empty.zip")
             File.WriteAllText(form.txtFile.Text, "")
-            Using timer = AnswerDialog("Error", Sub(box)
-                                                    shown = True
-                                                    box.Close()
-                                                End Sub)
+            Using timer = CloseErrorBox()
                 form.btnConvert.PerformClick()
             End Using
-            Assert.True(shown)
+            Assert.True(errorShown)
             Assert.Equal(0, form.ProgressBar1.Value)
         End Using
         Assert.Equal("-eur" & vbLf & "ROM", File.ReadAllText(Path.Combine(folder, "mslug.neo")))
@@ -125,14 +127,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ConvertOnAMissingFileShowsErrorAndRunsNothing()
-        Dim shown = False
-        Using form = ShowForm(), timer = AnswerDialog("Error", Sub(box)
-                                                          shown = True
-                                                          box.Close()
-                                                      End Sub)
+        Using form = ShowForm(), timer = CloseErrorBox()
             form.txtFile.Text = Path.Combine(Path.GetTempPath(), "no such rom.zip")
             form.btnConvert.PerformClick()
-            Assert.True(shown)
+            Assert.True(errorShown)
             Assert.Throws(Of InvalidOperationException)(Function() form.Process1.Id)
             Assert.Equal(0, form.ProgressBar1.Value)
         End Using
