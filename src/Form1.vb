@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class Form1
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
+    Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
         'Will do ROM conversion
         If File.Exists(txtFile.Text) = True Then 'Doesnt accept any file
             ProgressBar1.Value = 0
